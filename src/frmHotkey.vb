@@ -39,7 +39,8 @@ Public Class frmHotkey
 
         ' The hotkey is tied to this handle, so the form stays alive, only hidden.
         RegisterHotKey(Me.Handle, MYKEYID1, MOD_ALT, VK_Spacebar)
-        Me.Hide()
+        ' Show makes the form visible after Load returns, so the hide waits until then.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Hide))
     End Sub
 #End Region
 End Class
