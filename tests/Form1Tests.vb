@@ -61,9 +61,10 @@ Public Class Form1Tests
 
     <Fact>
     Sub ExitClosesPanelAndWidget()
+        Dim panel = RedApple.My.MyProject.Forms.Form2
         Widget.Leaf()
         Widget.ExitProgramToolStripMenuItem.PerformClick()
-        Assert.False(RedApple.My.MyProject.Forms.Form2.Visible)
+        Assert.True(panel.IsDisposed)
         Assert.True(Widget.IsDisposed)
     End Sub
 End Class

@@ -3,7 +3,8 @@ Imports System.Reflection
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Shows the widget as the program's start does, and closes and disposes its forms after each test (frmHotkey, disabled, stays alive on Close).
+''' Shows the widget as the program's start does, and closes and disposes its forms after each
+''' test (frmHotkey, being disabled, stays alive on Close).
 ''' </summary>
 Public MustInherit Class WidgetTest
     Implements IDisposable
