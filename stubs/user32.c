@@ -23,8 +23,6 @@ struct hotkey {
     Display *display;
     Window target;
     int id;
-    unsigned int modifiers;
-    KeyCode keycode;
     volatile int stop;
     pthread_t thread;
     struct hotkey *next;
@@ -84,17 +82,17 @@ int RegisterHotKey(intptr_t hwnd, int id, int fsModifiers, int vk)
     key->display = display;
     key->target = (Window)hwnd;
     key->id = id;
-    key->keycode = XKeysymToKeycode(display, keysym);
-    key->modifiers = (fsModifiers & MOD_ALT ? Mod1Mask : 0) | (fsModifiers & MOD_CONTROL ? ControlMask : 0)
+    KeyCode keycode = XKeysymToKeycode(display, keysym);
+    unsigned int modifiers = (fsModifiers & MOD_ALT ? Mod1Mask : 0) | (fsModifiers & MOD_CONTROL ? ControlMask : 0)
                    | (fsModifiers & MOD_SHIFT ? ShiftMask : 0) | (fsModifiers & MOD_WIN ? Mod4Mask : 0);
 
     pthread_mutex_lock(&lock);
     previous_handler = XSetErrorHandler(on_error);
     grabbing = display;
     grab_failed = 0;
-    XGrabKey(display, key->keycode, key->modifiers, DefaultRootWindow(display), False, GrabModeAsync, GrabModeAsync);
+    XGrabKey(display, keycode, modifiers, DefaultRootWindow(display), False, GrabModeAsync, GrabModeAsync);
     XSync(display, False);
-    int ok = key->keycode && !grab_failed;
+    int ok = keycode && !grab_failed;
     grabbing = NULL;
     XSetErrorHandler(previous_handler);
     if (ok) {
