@@ -68,8 +68,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Sends Win+M by pressing Win, then M, then releasing Win. The widget hides first so the
-    ''' shortcut acts on the other windows.
+    ''' Sends Win+M by pressing Win, then M, then releasing M and Win. The widget hides first so
+    ''' the shortcut acts on the other windows.
     ''' </summary>
     Public Sub Desktop()
         On Error Resume Next
@@ -77,6 +77,7 @@ Public Class Form1
         Me.Hide()
         keybd_event(VK_LWIN, 0, 0, 0)
         keybd_event(Asc("M"), 0, 0, 0)
+        keybd_event(Asc("M"), 0, KEYEVENTF_KEYUP, 0)
         keybd_event(VK_LWIN, 0, KEYEVENTF_KEYUP, 0)
 
     End Sub

@@ -32,10 +32,24 @@ Public Class Form1Tests
         Assert.Equal(New Point(280, 390), Widget.Location)
     End Sub
 
+    Private Declare Function dup Lib "libc" (fd As Integer) As Integer
+    Private Declare Function dup2 Lib "libc" (fd As Integer, fd2 As Integer) As Integer
+    Private Declare Function creat Lib "libc" (path As String, mode As Integer) As Integer
+    Private Declare Function close Lib "libc" (fd As Integer) As Integer
+
     <Fact>
     Sub DoubleClickOnAppleShowsDesktopAndWidgetAgain()
+        ' The user32 stand-in prints each key event to standard error; catch it in a file.
+        Dim log = Path.GetTempFileName(), saved = dup(2), fd = creat(log, &O600)
+        dup2(fd, 2)
         Raise(Widget.PictureBox1, "OnDoubleClick", EventArgs.Empty)
+        dup2(saved, 2)
+        close(fd)
+        close(saved)
         Assert.True(Widget.Visible)
+        Assert.Equal({"key 0x5B down", "key 0x4D down", "key 0x4D up", "key 0x5B up"},
+                     File.ReadAllLines(log).Where(Function(l) l.StartsWith("keybd_event: ")).Select(Function(l) l.Substring(13)))
+        File.Delete(log)
     End Sub
 
     <Fact>
