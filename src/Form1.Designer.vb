@@ -32,10 +32,10 @@ Partial Class Form1
         Me.ControlPanelToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DocumentsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PicturesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MusicToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.InternetExplorerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MozillaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.GoogleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripFacebook = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripTwitter = New System.Windows.Forms.ToolStripMenuItem()
         Me.PapaTmenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -63,7 +63,7 @@ Partial Class Form1
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HideMenuItem, Me.ToolStripSeparator1, Me.ComputerToolStripMenuItem, Me.ControlPanelToolStripMenuItem, Me.DocumentsToolStripMenuItem, Me.PicturesToolStripMenuItem, Me.ToolStripMenuItem2, Me.InternetExplorerToolStripMenuItem, Me.MozillaToolStripMenuItem, Me.ToolStripMenuItem1, Me.ToolStripFacebook, Me.ToolStripTwitter, Me.PapaTmenuItem, Me.ToolStripSeparator3, Me.MyNotesToolStripMenuItem, Me.ToolStripSeparator2, Me.ExitProgramToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HideMenuItem, Me.ToolStripSeparator1, Me.ComputerToolStripMenuItem, Me.ControlPanelToolStripMenuItem, Me.DocumentsToolStripMenuItem, Me.PicturesToolStripMenuItem, Me.MusicToolStripMenuItem, Me.InternetExplorerToolStripMenuItem, Me.MozillaToolStripMenuItem, Me.GoogleToolStripMenuItem, Me.ToolStripFacebook, Me.ToolStripTwitter, Me.PapaTmenuItem, Me.ToolStripSeparator3, Me.MyNotesToolStripMenuItem, Me.ToolStripSeparator2, Me.ExitProgramToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(201, 352)
         '
@@ -102,11 +102,11 @@ Partial Class Form1
         Me.PicturesToolStripMenuItem.Size = New System.Drawing.Size(200, 22)
         Me.PicturesToolStripMenuItem.Text = "Pictures"
         '
-        'ToolStripMenuItem2
+        'MusicToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(200, 22)
-        Me.ToolStripMenuItem2.Text = "Music"
+        Me.MusicToolStripMenuItem.Name = "MusicToolStripMenuItem"
+        Me.MusicToolStripMenuItem.Size = New System.Drawing.Size(200, 22)
+        Me.MusicToolStripMenuItem.Text = "Music"
         '
         'InternetExplorerToolStripMenuItem
         '
@@ -120,11 +120,11 @@ Partial Class Form1
         Me.MozillaToolStripMenuItem.Size = New System.Drawing.Size(200, 22)
         Me.MozillaToolStripMenuItem.Text = "Mozilla"
         '
-        'ToolStripMenuItem1
+        'GoogleToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(200, 22)
-        Me.ToolStripMenuItem1.Text = "Google"
+        Me.GoogleToolStripMenuItem.Name = "GoogleToolStripMenuItem"
+        Me.GoogleToolStripMenuItem.Size = New System.Drawing.Size(200, 22)
+        Me.GoogleToolStripMenuItem.Text = "Google"
         '
         'ToolStripFacebook
         '
@@ -222,8 +222,8 @@ Partial Class Form1
     Friend WithEvents MozillaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MyNotesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitProgramToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MusicToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GoogleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents ToolStripFacebook As System.Windows.Forms.ToolStripMenuItem
