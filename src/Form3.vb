@@ -9,7 +9,7 @@ Public Class Form3
         Form2.Hide()
     End Sub
 
-    Private Sub label5_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label5.MouseHover
+    Private Sub Label5_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label5.MouseHover
         Label5.Cursor = Cursors.Hand
     End Sub
 End Class

@@ -30,12 +30,12 @@ Public Class frmHotkey
         MyBase.WndProc(m)
     End Sub
 
-    Private Sub Form4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmHotkey_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Must use the same handle and id as registration to release Alt+Space.
         UnregisterHotKey(Me.Handle, MYKEYID1)
     End Sub
 
-    Private Sub Form4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmHotkey_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The hotkey is tied to this handle, so the form stays alive, only hidden.
         RegisterHotKey(Me.Handle, MYKEYID1, MOD_ALT, VK_Spacebar)
