@@ -1,7 +1,7 @@
 Public Class Form3
 
     ''' <summary>
-    ''' Hides this window and the main window after Form2.zalraLin runs.
+    ''' Hides this window and the panel, Form2, after Form2.zalraLin runs.
     ''' </summary>
     Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label5.Click
         Form2.zalraLin()

@@ -17,7 +17,7 @@ Public Class frmHotkey
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 
 
-        ' Only id MYKEYID1 toggles the main window; every message still reaches the base handler.
+        ' Only id MYKEYID1 toggles the panel, Form2; every message still reaches the base handler.
         If m.Msg = WM_HOTKEY And m.WParam.ToInt32() = MYKEYID1 Then
             If Form2.Visible = False Then
                 Form1.follow()
